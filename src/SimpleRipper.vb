@@ -5,7 +5,7 @@ Imports System.IO.StreamWriter
 
 Public Class SimpleRipper
     ''' <summary>
-    ''' With an upper bound of 32, these hold 33 name/URL pairs.
+    ''' With an upper bound of 32, these hold 33 name/URL pairs; Load resizes them to fit the stations file.
     ''' </summary>
     Dim genres(32) As String
     Dim genresSource(32) As String
@@ -23,6 +23,7 @@ Public Class SimpleRipper
         If (File.Exists(stations)) Then
             Dim stationLines() As String = File.ReadAllLines(stations)
             Dim z As Integer = 0
+            ReDim genres(stationLines.Length \ 2), genresSource(stationLines.Length \ 2)
             For j As Integer = 0 To stationLines.Length - 1
                 If (j Mod 2 = 0) Then
                     genres(z) = stationLines(j)
@@ -61,7 +62,7 @@ Public Class SimpleRipper
             needHelp = False
         Else
             RadioCatalog.SelectedIndex = 0
-            genreList.SelectedIndex = 0
+            If (genreList.Items.Count > 0) Then genreList.SelectedIndex = 0
             SavePath.Text = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
         End If
     End Sub
@@ -127,6 +128,7 @@ Public Class SimpleRipper
     End Sub
 
     Private Sub genreSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles genreSelect.Click
+        If (genreList.SelectedIndex < 0) Then Exit Sub
         MsgBox("The stream URL for '" + genreList.SelectedItem + "' was selected, step 1 is complete.", MsgBoxStyle.OkOnly, "Stream Selected")
         ' This relies on list positions matching genresSource positions, which holds only while no
         ' name line is blank.

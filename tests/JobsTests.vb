@@ -58,10 +58,27 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub Start_WithoutStationsFile_LoadsWithAnEmptyGenreList()
+        Dim file = Path.Combine(Application.StartupPath, "stations.txt")
+        IO.File.Move(file, file & ".away")
+        Try
+            Start()
+            Assert.Empty(form.genreList.Items)
+            Assert.Equal(0, form.RadioCatalog.SelectedIndex)
+            Assert.Equal(music, form.SavePath.Text)
+        Finally
+            IO.File.Move(file & ".away", file)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Select_PutsThePickedGenresUrlIntoStreamUrl()
         Start().genreList.SelectedIndex = 1
         Dim seen = Click(form.genreSelect, Answers.Press("OK"))
         Assert.Equal({"Stream Selected: The stream URL for '" & stations(2) & "' was selected, step 1 is complete."}, seen)
+        Assert.Equal(stations(3), form.StreamName.Text)
+        form.genreList.SelectedIndex = -1 ' as when the saved genre is not in the list
+        Assert.Empty(Click(form.genreSelect))
         Assert.Equal(stations(3), form.StreamName.Text)
     End Sub
 
