@@ -22,14 +22,14 @@ Public Class SimpleRipper
         Dim stations As String = Application.StartupPath() & "/stations.txt"
         If (File.Exists(stations)) Then
             Dim stationLines() As String = File.ReadAllLines(stations)
-            Dim z As Integer = 0
+            Dim pair As Integer = 0
             ReDim genres(stationLines.Length \ 2), genresSource(stationLines.Length \ 2)
             For j As Integer = 0 To stationLines.Length - 1
                 If (j Mod 2 = 0) Then
-                    genres(z) = stationLines(j)
+                    genres(pair) = stationLines(j)
                 Else
-                    genresSource(z) = stationLines(j)
-                    z += 1
+                    genresSource(pair) = stationLines(j)
+                    pair += 1
                 End If
             Next
         End If
