@@ -1,9 +1,9 @@
 ''' <summary>
-''' One test a job of Simple Ripper, through the real form, then the checks the jobs rest on.
+''' Tests of Simple Ripper through the real form.
 ''' Mono reads HOME once a process, so the run has its own HOME and each test starts there with
 ''' no settings file.
 ''' </summary>
-Public Class JobsTests
+Public Class SimpleRipperTests
     Implements IDisposable
 
     Private ReadOnly home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
